@@ -68,17 +68,9 @@ End Class
 ''' </summary>
 Public Class PropertysSobyt
     Public Shared Current As PropertysSobyt
-    Public ReadOnly MyObj As Object
-    Public ReadOnly e As EventArgs
-    Public ReadOnly Arguments As Object
-    Public ReadOnly Name As String
     Private ReadOnly outer As PropertysSobyt
 
     Sub New(ByVal MyObj As Object, ByVal e As EventArgs, ByVal Arguments As Object, ByVal Name As String)
-        Me.MyObj = MyObj
-        Me.e = e
-        Me.Arguments = Arguments
-        Me.Name = Name
         outer = Current
         Current = Me
     End Sub
