@@ -63,8 +63,8 @@ Public Class runObj
 End Class
 
 ''' <summary>
-''' The properties of the event being handled. Made, it becomes the current event; Zavershit ends
-''' it and the event it was nested in becomes current again.
+''' The event being handled; the program reads none of the values it is made with. Made, it
+''' becomes the current event; Zavershit ends it and the event it was nested in becomes current again.
 ''' </summary>
 Public Class PropertysSobyt
     Public Shared Current As PropertysSobyt
