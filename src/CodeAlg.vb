@@ -97,7 +97,7 @@ Partial Module CodeAlg
         RunProj.GetObjFromUniqName("Окно1.НадписьПримечание").Props.Text = RunProj.GetObjFromUniqName("Окно1.Триал1").Props.Remark
         ' The prefix is added only to a non-empty remark, so an empty remark leaves the label
         ' blank.
-        If returnBoolean(RunProj.GetObjFromUniqName("Окно1.НадписьПримечание").Props.Text <> "") Then
+        If RunProj.GetObjFromUniqName("Окно1.НадписьПримечание").Props.Text <> "" Then
             RunProj.GetObjFromUniqName("Окно1.НадписьПримечание").Props.Text = ("Примечание: " & RunProj.GetObjFromUniqName("Окно1.НадписьПримечание").Props.Text)
         End If
         py.Zavershit()

@@ -22,11 +22,6 @@ Module Runtime
     Function DaOrNet(ByVal value As Object) As Boolean
         Return UCase(value) = UCase(trans("Да", False, False, False))
     End Function
-
-    ''' <summary>The Boolean of a condition's result.</summary>
-    Function returnBoolean(ByVal value As Object) As Boolean
-        Return CBool(value)
-    End Function
 End Module
 
 ''' <summary>The running program: its objects by unique name and its state.</summary>
