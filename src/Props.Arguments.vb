@@ -127,7 +127,7 @@ Partial Module Props
             If MyObj Is Nothing Then Return Nothing
             ' One extra slot goes in front of the column labels. With 3 columns the array has 4
             ' entries: slot 0 is the target row number and column i goes to slot i + 1.
-            Dim args(MyObj(0).obj.columns.count - 1 + 1) As String
+            Dim args(MyObj(0).obj.columns.count) As String
             args(0) = trans("Номер строки куда вставлять", False, False, False)
             For i As Integer = 0 To MyObj(0).obj.columns.count - 1
                 ' Here the index comes right after the label text and before the quoted header, a
