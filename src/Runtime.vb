@@ -58,19 +58,13 @@ Public Class runObj
 End Class
 
 ''' <summary>
-''' The event being handled; the program reads none of the values it is made with. Made, it
-''' becomes the current event; Zavershit ends it and the event it was nested in becomes current again.
+''' The event being handled, made as a handler begins and ended with Zavershit; the program reads
+''' none of its values.
 ''' </summary>
 Public Class PropertysSobyt
-    Public Shared Current As PropertysSobyt
-    Private ReadOnly outer As PropertysSobyt
-
     Sub New(ByVal MyObj As Object, ByVal e As EventArgs, ByVal Arguments As Object, ByVal Name As String)
-        outer = Current
-        Current = Me
     End Sub
 
     Public Sub Zavershit()
-        Current = outer
     End Sub
 End Class
